@@ -86,7 +86,7 @@ Public Class JobTests
         Dim hw = Launch("MMCMainFrame")
         Dim box = OpenMesg()
         box.txtpwd.Text = "secret"
-        Assert.Equal("|All Administrator tools are allowed to run for this Windows session.", MessageOf(Sub() box.cmdcancel.PerformClick()))
+        Assert.Equal("|All Administrator tools are allowed to run for this Windows session.", MessageOf(Sub() box.cmdcontinue.PerformClick()))
         Assert.True(box.IsDisposed)
         Assert.True(Module1.adminToolsUnlocked)
         Assert.Equal("Administrator Tools", Module1.allowedApp)
@@ -120,7 +120,7 @@ Public Class JobTests
         Dim hw = Launch("TaskManagerWindow")
         Dim box = OpenMesg()
         box.txtpwd.Text = "wrong"
-        box.cmdcancel.PerformClick()
+        box.cmdcontinue.PerformClick()
         Assert.False(Pump(Function() box.IsDisposed OrElse Not box.Visible, 1))
         Assert.False(Module1.taskmanUnLocked)
         Assert.Equal("", Module1.allowedApp)
@@ -134,7 +134,7 @@ Public Class JobTests
         Dim box = OpenMesg()
         Assert.StartsWith("No Password Found.", box.Label3.Text)
         Assert.Equal(SystemColors.ActiveCaption, box.Panel1.BackColor)
-        Assert.Null(MessageOf(Sub() box.cmdcancel.PerformClick()))
+        Assert.Null(MessageOf(Sub() box.cmdcontinue.PerformClick()))
         Assert.True(Module1.fileTempUnlocked)
     End Sub
 

@@ -24,7 +24,7 @@ Partial Class mesg
     <System.Diagnostics.DebuggerStepThrough()> _
     Private Sub InitializeComponent()
         Me.Label1 = New System.Windows.Forms.Label()
-        Me.cmdcancel = New System.Windows.Forms.Button()
+        Me.cmdcontinue = New System.Windows.Forms.Button()
         Me.txtpwd = New System.Windows.Forms.TextBox()
         Me.cmdclose = New System.Windows.Forms.Button()
         Me.chkkeep = New System.Windows.Forms.CheckBox()
@@ -56,17 +56,17 @@ Partial Class mesg
         Me.Label1.Text = "Enter password to continue:"
         Me.Label1.TextAlign = System.Drawing.ContentAlignment.MiddleLeft
         '
-        'cmdcancel
+        'cmdcontinue
         '
-        Me.cmdcancel.BackColor = System.Drawing.Color.Transparent
-        Me.cmdcancel.DialogResult = System.Windows.Forms.DialogResult.Cancel
-        Me.cmdcancel.ForeColor = System.Drawing.Color.Black
-        Me.cmdcancel.Location = New System.Drawing.Point(24, 15)
-        Me.cmdcancel.Name = "cmdcancel"
-        Me.cmdcancel.Size = New System.Drawing.Size(75, 24)
-        Me.cmdcancel.TabIndex = 1
-        Me.cmdcancel.Text = "Continue"
-        Me.cmdcancel.UseVisualStyleBackColor = False
+        Me.cmdcontinue.BackColor = System.Drawing.Color.Transparent
+        Me.cmdcontinue.DialogResult = System.Windows.Forms.DialogResult.Cancel
+        Me.cmdcontinue.ForeColor = System.Drawing.Color.Black
+        Me.cmdcontinue.Location = New System.Drawing.Point(24, 15)
+        Me.cmdcontinue.Name = "cmdcontinue"
+        Me.cmdcontinue.Size = New System.Drawing.Size(75, 24)
+        Me.cmdcontinue.TabIndex = 1
+        Me.cmdcontinue.Text = "Continue"
+        Me.cmdcontinue.UseVisualStyleBackColor = False
         '
         'txtpwd
         '
@@ -163,7 +163,7 @@ Partial Class mesg
         'Panel2
         '
         Me.Panel2.BackColor = System.Drawing.Color.WhiteSmoke
-        Me.Panel2.Controls.Add(Me.cmdcancel)
+        Me.Panel2.Controls.Add(Me.cmdcontinue)
         Me.Panel2.Controls.Add(Me.cmdhelp)
         Me.Panel2.Controls.Add(Me.cmdclose)
         Me.Panel2.Dock = System.Windows.Forms.DockStyle.Bottom
@@ -195,7 +195,7 @@ Partial Class mesg
         '
         'mesg
         '
-        Me.AcceptButton = Me.cmdcancel
+        Me.AcceptButton = Me.cmdcontinue
         Me.AutoScaleDimensions = New System.Drawing.SizeF(6.0!, 13.0!)
         Me.AutoScaleMode = System.Windows.Forms.AutoScaleMode.Font
         Me.BackColor = System.Drawing.Color.Black
@@ -227,7 +227,7 @@ Partial Class mesg
 
     End Sub
     Friend WithEvents Label1 As System.Windows.Forms.Label
-    Friend WithEvents cmdcancel As System.Windows.Forms.Button
+    Friend WithEvents cmdcontinue As System.Windows.Forms.Button
     Friend WithEvents txtpwd As System.Windows.Forms.TextBox
     Friend WithEvents cmdclose As System.Windows.Forms.Button
     Friend WithEvents chkkeep As System.Windows.Forms.CheckBox

@@ -3,7 +3,7 @@ Namespace tracker
 Public Class mesg
 
 
-    Private Sub cmdcancel_Click(sender As Object, e As EventArgs) Handles cmdcancel.Click
+    Private Sub cmdcontinue_Click(sender As Object, e As EventArgs) Handles cmdcontinue.Click
         ' A wrong password does nothing, so the prompt stays open until the match or Cancel.
         If txtpwd.Text = Module1.userPWD Then
             ' 1 is SW_SHOWNORMAL, which restores the blocked window before the prompt closes.
