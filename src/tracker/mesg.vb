@@ -29,7 +29,7 @@ Public Class mesg
 
     Private Sub cmdclose_Click(sender As Object, e As EventArgs) Handles cmdclose.Click
         ' Any error, such as Kill being refused, jumps past Me.Close and leaves the prompt up.
-        On Error GoTo L0
+        On Error GoTo err_handler
         For Each Proceso As Process In Process.GetProcesses
             If Proceso.MainWindowHandle = appHW Then Proceso.Kill()
 
@@ -40,7 +40,7 @@ Public Class mesg
 
         Thread.Sleep(3000)
         Me.Close()
-L0:
+err_handler:
     End Sub
 
     Private Sub mesg_Load(sender As Object, e As EventArgs) Handles MyBase.Load
