@@ -2,8 +2,7 @@ Namespace wgengine
 Public Class PasswordForm
     Dim num As Integer
     Private Sub PasswordForm_FormClosing(ByVal sender As Object, ByVal e As System.Windows.Forms.FormClosingEventArgs) Handles Me.FormClosing
-        Dim retVal As Integer
-        retVal = PostMessage(cacheHW, &H10, 0, 0)
+        PostMessage(cacheHW, &H10, 0, 0)
         cacheTitle = ""
     End Sub
 
@@ -64,8 +63,8 @@ err_handler:
     End Sub
 
     Private Sub tmrtracker_Tick(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles tmrtracker.Tick
-        Dim retVal As Integer, className As String = Nothing 'lpClassName
-        retVal = FindWindow(className, cacheTitle)
+        Dim retVal As Integer
+        retVal = FindWindow(Nothing, cacheTitle)
         If retVal = 0 Then
             lblPassword.Text = "Task is no longer open. Click Cancel to return to Windows."
         End If
