@@ -32,13 +32,13 @@ err_handler:
         Dim sMessage As String, sMessage2 As String
         Select Case passwordMode
             Case "app"
-                If txtPass.Text = userPassworde Then
+                If txtPass.Text = userPassword Then
                     permitTask = cacheTitle
                     cacheTitle = ""
                     txtPass.Text = ""
                     Me.Hide()
                 Else
-                    If userPassworde = "letmein" Then
+                    If userPassword = "letmein" Then
                         sMessage = "Invalid password. The default password is: letmein"
                     Else
                         sMessage = "Invalid password. Please try again."
@@ -46,13 +46,13 @@ err_handler:
                     MessageBox.Show(sMessage, "WinGuard", MessageBoxButtons.OK, MessageBoxIcon.Warning)
                 End If
             Case "ins"
-                If txtPass.Text = userPassworde Then
+                If txtPass.Text = userPassword Then
                     LockInstall2 = True
                     cacheTitle = ""
                     txtPass.Text = ""
                     Me.Hide()
                 Else
-                    If userPassworde = "letmein" Then
+                    If userPassword = "letmein" Then
                         sMessage2 = "Invalid password. The default password is: letmein"
                     Else
                         sMessage2 = "Invalid password. Please try again."
